@@ -15,32 +15,31 @@ Public Class mainForm
         Try
             Dim linectr As Integer
             Dim tmpStr As String
-            Dim objReader As System.IO.StreamReader
-            objReader = System.IO.File.OpenText("ping.txt")
-            ' File layout, one value per line, matching the save order: 0 for name mode, anything
-            ' else for IP mode; computer; interval in seconds; sound code. Extra lines are
-            ' ignored.
-            Do While objReader.Peek() <> -1
-                tmpStr = objReader.ReadLine()
-                If linectr = 0 Then
-                    Dim val As Integer = Int32.Parse(tmpStr)
-                    If val = 0 Then
-                        radNetBios.Checked = True
-                    Else
-                        radIP.Checked = True
+            Using objReader As System.IO.StreamReader = System.IO.File.OpenText("ping.txt")
+                ' File layout, one value per line, matching the save order: 0 for name mode, anything
+                ' else for IP mode; computer; interval in seconds; sound code. Extra lines are
+                ' ignored.
+                Do While objReader.Peek() <> -1
+                    tmpStr = objReader.ReadLine()
+                    If linectr = 0 Then
+                        Dim val As Integer = Int32.Parse(tmpStr)
+                        If val = 0 Then
+                            radNetBios.Checked = True
+                        Else
+                            radIP.Checked = True
+                        End If
+                    ElseIf linectr = 1 Then
+                        txtComputer.Clear()
+                        txtComputer.Text = tmpStr
+                    ElseIf linectr = 2 Then
+                        txtTimeout.Clear()
+                        txtTimeout.Text = tmpStr
+                    ElseIf linectr = 3 Then
+                        sound = CInt(tmpStr)
                     End If
-                ElseIf linectr = 1 Then
-                    txtComputer.Clear()
-                    txtComputer.Text = tmpStr
-                ElseIf linectr = 2 Then
-                    txtTimeout.Clear()
-                    txtTimeout.Text = tmpStr
-                ElseIf linectr = 3 Then
-                    sound = CInt(tmpStr)
-                End If
-                linectr = linectr + 1
-            Loop
-            objReader.Close()
+                    linectr = linectr + 1
+                Loop
+            End Using
         Catch ex As Exception
             ' A missing file or a bad number restores all defaults, replacing any fields already
             ' read.

@@ -94,12 +94,11 @@ Public Class mainForm
                     result = ping(.txtComputer.Text)
                 Else
                     Try
-                        ' In name mode every resolved address is pinged in turn, and each reply
-                        ' overwrites result, so only the last address decides online or offline. A
-                        ' failed lookup leaves result False.
+                        ' In name mode every resolved address is pinged in turn, and the computer is
+                        ' online when any of them answers. A failed lookup leaves result False.
                         Dim hostInfo = System.Net.Dns.GetHostEntry(txtComputer.Text)
                         For Each ip In hostInfo.AddressList
-                            result = ping(ip.ToString)
+                            If ping(ip.ToString) Then result = True
                         Next
                     Catch ex As Exception
 
@@ -214,18 +213,18 @@ Public Class mainForm
         'to save the current info
         Try
             ' This replaces the file read at startup.
-            Dim objWriter As System.IO.StreamWriter = System.IO.File.CreateText("ping.txt")
-            Dim tmpStr As String
-            If radNetBios.Checked = True Then
-                tmpStr = "0"
-            Else
-                tmpStr = "1"
-            End If
-            objWriter.WriteLine(tmpStr)
-            objWriter.WriteLine(Me.txtComputer.Text.ToString)
-            objWriter.WriteLine(Me.txtTimeout.Text.ToString)
-            objWriter.WriteLine(sound.ToString)
-            objWriter.Close()
+            Using objWriter As System.IO.StreamWriter = System.IO.File.CreateText("ping.txt")
+                Dim tmpStr As String
+                If radNetBios.Checked = True Then
+                    tmpStr = "0"
+                Else
+                    tmpStr = "1"
+                End If
+                objWriter.WriteLine(tmpStr)
+                objWriter.WriteLine(Me.txtComputer.Text.ToString)
+                objWriter.WriteLine(Me.txtTimeout.Text.ToString)
+                objWriter.WriteLine(sound.ToString)
+            End Using
         Catch ex As Exception
 
         End Try

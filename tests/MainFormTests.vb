@@ -217,13 +217,13 @@ Public Class MainFormTests
     Public Sub AboutAndMinimizeToTrayShowTheirBoxes()
         Open()
         Assert.Equal("About", BoxTitle(form.AboutToolStripMenuItem))
-        Assert.Equal("Error", BoxTitle(form.ExitToolStripMenuItem))
+        Assert.Equal("Error", BoxTitle(form.MinimizeToTrayToolStripMenuItem))
     End Sub
 
     <Fact>
     Public Sub ExitClosesTheWindow()
         Open()
-        form.ExitToolStripMenuItem1.PerformClick()
+        form.ExitToolStripMenuItem.PerformClick()
         Assert.True(form.IsDisposed)
     End Sub
 End Class

@@ -41,8 +41,8 @@ Partial Class mainForm
         Me.NoneToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.HelpToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.AboutToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.lblTimeout = New System.Windows.Forms.Label()
-        Me.txtTimeout = New System.Windows.Forms.TextBox()
+        Me.lblInterval = New System.Windows.Forms.Label()
+        Me.txtInterval = New System.Windows.Forms.TextBox()
         Me.lblStatus = New System.Windows.Forms.Label()
         Me.Timer1 = New System.Windows.Forms.Timer(Me.components)
         Me.btnStop = New System.Windows.Forms.Button()
@@ -187,22 +187,22 @@ Partial Class mainForm
         Me.AboutToolStripMenuItem.Size = New System.Drawing.Size(107, 22)
         Me.AboutToolStripMenuItem.Text = "&About"
         '
-        'lblTimeout
+        'lblInterval
         '
-        Me.lblTimeout.AutoSize = True
-        Me.lblTimeout.Location = New System.Drawing.Point(12, 102)
-        Me.lblTimeout.Name = "lblTimeout"
-        Me.lblTimeout.Size = New System.Drawing.Size(97, 13)
-        Me.lblTimeout.TabIndex = 10
-        Me.lblTimeout.Text = "Interval (seconds): "
+        Me.lblInterval.AutoSize = True
+        Me.lblInterval.Location = New System.Drawing.Point(12, 102)
+        Me.lblInterval.Name = "lblInterval"
+        Me.lblInterval.Size = New System.Drawing.Size(97, 13)
+        Me.lblInterval.TabIndex = 10
+        Me.lblInterval.Text = "Interval (seconds): "
         '
-        'txtTimeout
+        'txtInterval
         '
-        Me.txtTimeout.Location = New System.Drawing.Point(111, 102)
-        Me.txtTimeout.Name = "txtTimeout"
-        Me.txtTimeout.Size = New System.Drawing.Size(159, 20)
-        Me.txtTimeout.TabIndex = 11
-        Me.txtTimeout.Text = "300"
+        Me.txtInterval.Location = New System.Drawing.Point(111, 102)
+        Me.txtInterval.Name = "txtInterval"
+        Me.txtInterval.Size = New System.Drawing.Size(159, 20)
+        Me.txtInterval.TabIndex = 11
+        Me.txtInterval.Text = "300"
         '
         'lblStatus
         '
@@ -284,8 +284,8 @@ Partial Class mainForm
         Me.Controls.Add(Me.StatusStrip1)
         Me.Controls.Add(Me.btnStop)
         Me.Controls.Add(Me.lblStatus)
-        Me.Controls.Add(Me.txtTimeout)
-        Me.Controls.Add(Me.lblTimeout)
+        Me.Controls.Add(Me.txtInterval)
+        Me.Controls.Add(Me.lblInterval)
         Me.Controls.Add(Me.txtComputer)
         Me.Controls.Add(Me.btnStart)
         Me.Controls.Add(Me.radIP)
@@ -315,8 +315,8 @@ Partial Class mainForm
     Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents lblTimeout As System.Windows.Forms.Label
-    Friend WithEvents txtTimeout As System.Windows.Forms.TextBox
+    Friend WithEvents lblInterval As System.Windows.Forms.Label
+    Friend WithEvents txtInterval As System.Windows.Forms.TextBox
     Friend WithEvents lblStatus As System.Windows.Forms.Label
     Friend WithEvents Timer1 As System.Windows.Forms.Timer
     Friend WithEvents btnStop As System.Windows.Forms.Button

@@ -6,7 +6,7 @@ Public Class mainForm
     Dim soundplayed As Boolean = False
     Dim newtimeonline As Boolean = True
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub mainForm_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Defaults go in first so that a short file keeps them for the missing fields.
         reset()
         radNetBios.Checked = True
@@ -32,8 +32,8 @@ Public Class mainForm
                         txtComputer.Clear()
                         txtComputer.Text = tmpStr
                     ElseIf linectr = 2 Then
-                        txtTimeout.Clear()
-                        txtTimeout.Text = tmpStr
+                        txtInterval.Clear()
+                        txtInterval.Text = tmpStr
                     ElseIf linectr = 3 Then
                         sound = CInt(tmpStr)
                     End If
@@ -68,12 +68,12 @@ Public Class mainForm
 
 
     Private Sub btnStart_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnStart.Click
-        If txtTimeout.Text.Length > 0 Then
+        If txtInterval.Text.Length > 0 Then
             Try
                 ' The interval is given in seconds; "300" gives 300000 ms. A parse failure, an
                 ' overflowing product or an interval the timer rejects falls into the empty Catch,
                 ' and then nothing is started.
-                Dim tmp As Integer = Int32.Parse(txtTimeout.Text) * 1000
+                Dim tmp As Integer = Int32.Parse(txtInterval.Text) * 1000
                 Timer1.Interval = tmp
                 Timer1.Enabled = True
                 Timer1.Start()
@@ -143,7 +143,7 @@ Public Class mainForm
 
     Private Sub ResetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ResetToolStripMenuItem.Click
         ' Reset reloads ping.txt, so saved settings come back, not bare defaults.
-        Form1_Load(sender, e)
+        mainForm_Load(sender, e)
     End Sub
     Private Sub reset()
         With Me
@@ -151,7 +151,7 @@ Public Class mainForm
             .radNetBios.Checked = True
             .lblStatus.Text = "Click Start"
             Timer1.Stop()
-            .txtTimeout.Text = "300"
+            .txtInterval.Text = "300"
             toolLblStatus.Text = "Not Running"
             soundplayed = False
             sound = 1
@@ -222,7 +222,7 @@ Public Class mainForm
                 End If
                 objWriter.WriteLine(tmpStr)
                 objWriter.WriteLine(Me.txtComputer.Text.ToString)
-                objWriter.WriteLine(Me.txtTimeout.Text.ToString)
+                objWriter.WriteLine(Me.txtInterval.Text.ToString)
                 objWriter.WriteLine(sound.ToString)
             End Using
         Catch ex As Exception

@@ -32,7 +32,7 @@ Public Class MainFormTests
         form.radIP.Checked = ip
         form.radNetBios.Checked = Not ip
         form.txtComputer.Text = computer
-        form.txtTimeout.Text = interval
+        form.txtInterval.Text = interval
         form.btnStart.PerformClick()
     End Sub
 
@@ -53,7 +53,7 @@ Public Class MainFormTests
     Private Sub AssertDefaults()
         Assert.True(form.radNetBios.Checked)
         Assert.Equal("Computername", form.txtComputer.Text)
-        Assert.Equal("300", form.txtTimeout.Text)
+        Assert.Equal("300", form.txtInterval.Text)
         Assert.Equal("Click Start", form.lblStatus.Text)
         Assert.Equal("Not Running", form.toolLblStatus.Text)
         Assert.Empty(form.log.Items)
@@ -71,7 +71,7 @@ Public Class MainFormTests
         Open("1", "127.0.0.1", "5", "3")
         Assert.True(form.radIP.Checked)
         Assert.Equal("127.0.0.1", form.txtComputer.Text)
-        Assert.Equal("5", form.txtTimeout.Text)
+        Assert.Equal("5", form.txtInterval.Text)
         Assert.Equal("3", Saved()(3))
     End Sub
 
@@ -80,7 +80,7 @@ Public Class MainFormTests
         Open("1", "host")
         Assert.True(form.radIP.Checked)
         Assert.Equal("host", form.txtComputer.Text)
-        Assert.Equal("300", form.txtTimeout.Text)
+        Assert.Equal("300", form.txtInterval.Text)
     End Sub
 
     <Fact>
@@ -161,7 +161,7 @@ Public Class MainFormTests
         Open()
         form.radIP.Checked = True
         form.txtComputer.Text = "127.0.0.1"
-        form.txtTimeout.Text = "60"
+        form.txtInterval.Text = "60"
         Assert.Equal({"1", "127.0.0.1", "60", "1"}, Saved())
     End Sub
 
@@ -172,7 +172,7 @@ Public Class MainFormTests
         form.ResetToolStripMenuItem.PerformClick()
         Assert.True(form.radIP.Checked)
         Assert.Equal("127.0.0.1", form.txtComputer.Text)
-        Assert.Equal("5", form.txtTimeout.Text)
+        Assert.Equal("5", form.txtInterval.Text)
         Assert.False(form.Timer1.Enabled)
         Assert.Equal("Not Running", form.toolLblStatus.Text)
         Assert.Empty(form.log.Items)

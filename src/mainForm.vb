@@ -22,8 +22,7 @@ Public Class mainForm
                 Do While objReader.Peek() <> -1
                     tmpStr = objReader.ReadLine()
                     If linectr = 0 Then
-                        Dim val As Integer = Int32.Parse(tmpStr)
-                        If val = 0 Then
+                        If Int32.Parse(tmpStr) = 0 Then
                             radNetBios.Checked = True
                         Else
                             radIP.Checked = True
@@ -58,8 +57,8 @@ Public Class mainForm
             Dim Data() As Byte = New Byte() {1, 2, 3, 4, 5, 6, 7, 8, 9, 10, 11, 12, 13, 14, 15, 16, 17, 18}
             ' This value goes in as the timeout argument of Send, so each attempt waits up to 6000
             ' ms. Ticks run on the UI thread, which stays blocked meanwhile.
-            Dim Buffer As Integer = 6000
-            Dim objPingReply As System.Net.NetworkInformation.PingReply = objPing.Send(ipAddr, Buffer, Data)
+            Dim timeout As Integer = 6000
+            Dim objPingReply As System.Net.NetworkInformation.PingReply = objPing.Send(ipAddr, timeout, Data)
             Return (objPingReply.Status = Net.NetworkInformation.IPStatus.Success)
         Else
             Return False
@@ -73,8 +72,7 @@ Public Class mainForm
                 ' The interval is given in seconds; "300" gives 300000 ms. A parse failure, an
                 ' overflowing product or an interval the timer rejects falls into the empty Catch,
                 ' and then nothing is started.
-                Dim tmp As Integer = Int32.Parse(txtInterval.Text) * 1000
-                Timer1.Interval = tmp
+                Timer1.Interval = Int32.Parse(txtInterval.Text) * 1000
                 Timer1.Enabled = True
                 Timer1.Start()
                 toolLblStatus.Text = "Running"
@@ -162,9 +160,7 @@ Public Class mainForm
     End Sub
 
     Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AboutToolStripMenuItem.Click
-        With Me
-            MsgBox("V2.5 - Programmed By Jordan Blake", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "About")
-        End With
+        MsgBox("V2.5 - Programmed By Jordan Blake", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "About")
     End Sub
 
     Private Sub ExitToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem.Click
@@ -184,9 +180,7 @@ Public Class mainForm
     End Sub
 
     Private Sub MinimizeToTrayToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MinimizeToTrayToolStripMenuItem.Click
-        With Me
-            MsgBox("Not done yet", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "Error")
-        End With
+        MsgBox("Not done yet", MsgBoxStyle.OkCancel + MsgBoxStyle.Information, "Error")
 
     End Sub
 
